@@ -70,6 +70,7 @@ Partial Class Form1
         Me.M_File = New System.Windows.Forms.ToolStripMenuItem()
         Me.M_F_Open = New System.Windows.Forms.ToolStripMenuItem()
         Me.M_F_OverWrite = New System.Windows.Forms.ToolStripMenuItem()
+        Me.M_F_Midi = New System.Windows.Forms.ToolStripMenuItem()
         Me.Vis = New System.Windows.Forms.PictureBox()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
         Me.Tab.SuspendLayout()
@@ -630,7 +631,7 @@ Partial Class Form1
         '
         'M_File
         '
-        Me.M_File.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.M_F_Open, Me.M_F_OverWrite})
+        Me.M_File.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.M_F_Open, Me.M_F_OverWrite, Me.M_F_Midi})
         Me.M_File.Name = "M_File"
         Me.M_File.Size = New System.Drawing.Size(67, 20)
         Me.M_File.Text = "ファイル(&F)"
@@ -648,6 +649,12 @@ Partial Class Form1
         Me.M_F_OverWrite.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.M_F_OverWrite.Size = New System.Drawing.Size(169, 22)
         Me.M_F_OverWrite.Text = "上書き保存"
+        '
+        'M_F_Midi
+        '
+        Me.M_F_Midi.Name = "M_F_Midi"
+        Me.M_F_Midi.Size = New System.Drawing.Size(169, 22)
+        Me.M_F_Midi.Text = "MIDIテスト(&M)..."
         '
         'Vis
         '
@@ -740,6 +747,7 @@ Partial Class Form1
     Friend WithEvents Btn_StgPal As System.Windows.Forms.Button
     Friend WithEvents Lb_stg As System.Windows.Forms.Label
     Friend WithEvents M_F_OverWrite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents M_F_Midi As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents num_Shutter As System.Windows.Forms.NumericUpDown
     Friend WithEvents lbl_Shutter As System.Windows.Forms.Label
     Friend WithEvents num_Boss As System.Windows.Forms.NumericUpDown

@@ -149,6 +149,18 @@ Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' MIDIテストメニュー イベントハンドラー
+    ''' </summary>
+    ''' <param name="sender">sender</param>
+    ''' <param name="e">e</param>
+    ''' <remarks></remarks>
+    Private Sub M_F_Midi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_F_Midi.Click
+        Dim dia As New Form2
+        dia.ShowDialog()
+        dia.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' 上書き保存メニュー イベントハンドラー
     ''' </summary>
     ''' <param name="sender">sender</param>
@@ -213,8 +225,10 @@ Public Class Form1
                 ScrAdr += 1
             End While
 
+            IsInitialized = False
             Cm_Chip1.SelectedIndex = 0
             Cm_Chip2.SelectedIndex = 0
+            IsInitialized = True
 
             stgsel.SelectedIndex = 0
             ' Setting index 0 raises no event when stage 0 is already selected, so the handler is
