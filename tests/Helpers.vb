@@ -45,43 +45,39 @@ Module Helpers
         Return path
     End Function
 
-    ''' <summary>Runs act on the next form to open, from a timer inside that form's modal loop.</summary>
-    Sub OnNextDialog(ByVal act As Action(Of Form))
+    ''' <summary>Runs open, which shows a modal form, and act on that form from a timer inside its modal
+    ''' loop; a failure in act closes the form and is thrown here, and so is a form that never opened.</summary>
+    Sub Modal(ByVal open As Action, ByVal act As Action(Of Form))
         Dim n As Integer = Application.OpenForms.Count
+        Dim failure As Exception = New InvalidOperationException("no form opened")
         Dim t As New Timer With {.Interval = 20}
         AddHandler t.Tick, Sub()
                                If Application.OpenForms.Count <= n Then Return
                                t.Dispose()
-                               act(Application.OpenForms(Application.OpenForms.Count - 1))
+                               Dim d As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                               Try
+                                   failure = Nothing
+                                   act(d)
+                               Catch ex As Exception
+                                   failure = ex
+                                   d.Close()
+                               End Try
                            End Sub
         t.Start()
+        open()
+        t.Dispose()
+        If failure IsNot Nothing Then Throw New Exception("in the dialog", failure)
     End Sub
 
     ''' <summary>Starts Form1 as the program does and answers its open dialog with path.</summary>
-    '''<summary>Runs open, which shows a modal form, and act on that form; a failure in act closes it.</summary>
-    Sub Modal(ByVal open As Action, ByVal act As Action(Of Form))
-        Dim failure As Exception = Nothing
-        OnNextDialog(Sub(d)
-                         Try
-                             act(d)
-                         Catch ex As Exception
-                             failure = ex
-                             d.Close()
-                         End Try
-                     End Sub)
-        open()
-        If failure IsNot Nothing Then Throw New Exception("in " & failure.TargetSite.Name, failure)
-    End Sub
-
     Function OpenForm1(ByVal path As String) As Form1
         Dim f As New Form1
         f.romOpen.FileName = path
-        OnNextDialog(Sub(d) d.AcceptButton.PerformClick())
-        f.Show()
+        Modal(Sub() f.Show(), Sub(d) d.AcceptButton.PerformClick())
         Return f
     End Function
 
-    '''<summary>Drags label i of the scroll panel by dx, dy with the left button, as Form1's handlers see it.</summary>
+    ''' <summary>Drags label i of the scroll panel by dx, dy with the left button, as Form1's handlers see it.</summary>
     Sub Drag(ByVal f As Form1, ByVal i As Integer, ByVal dx As Integer, ByVal dy As Integer)
         Dim lbl As Control = f.Pn_Scroll.Controls(i)
         Invoke(f, "labelGroup_MouseDown", lbl, Mouse(MouseButtons.Left, 1, 1))
@@ -89,7 +85,7 @@ Module Helpers
         Invoke(f, "Pn_Scroll_MouseUp", lbl, Mouse(MouseButtons.Left, 1 + dx, 1 + dy))
     End Sub
 
-    '''<summary>Clicks the colour n in an open SelectPalette.</summary>
+    ''' <summary>Clicks the colour n in an open SelectPalette.</summary>
     Sub PickColour(ByVal d As Form, ByVal n As Integer)
         For Each c As Button In DirectCast(d, SelectPalette).Tb.Controls
             If c.TabIndex = n Then c.PerformClick()
