@@ -97,13 +97,12 @@ Public Class SpriteBankSetting
         En_Lbl_Show(0)
         ' Changing from -1 to 0 raises Sel_Index_SelectedIndexChanged, which loads set 0 and
         ' colours the palette buttons. When the form is shown again with set 0 still selected no
-        ' event is raised, so the labels and palette buttons are also redrawn below.
+        ' event is raised, so the palette buttons are also coloured below.
         Sel_Index.SelectedIndex = 0
         Cmb_SortEn.SelectedIndex = 0
         En_Buf_Load(Sel_Index.SelectedIndex)
         En_Txt_Out(Sel_Index.SelectedIndex)
         En_Pal_Txt_Out(Sel_Index.SelectedIndex)
-        En_Lbl_Show(Sel_Index.SelectedIndex)
         En_Pal_Show(Sel_Index.SelectedIndex)
         ' Resize can fire before pattenGroup exists, so the resize handler waits for this flag.
         IsInit = True
