@@ -8,6 +8,12 @@ Public Class SpriteBankTests
         Return items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
 
+    ''' <summary>Turns on sprite bank mode and runs act on the dialog that 設定 opens.</summary>
+    Private Shared Sub Dialog(ByVal f As Form1, ByVal act As Action(Of SpriteBankSetting))
+        f.RB_IsSprite.Checked = True
+        Modal(Sub() f.Btn_Setting.PerformClick(), Sub(d) act(DirectCast(d, SpriteBankSetting)))
+    End Sub
+
     <Fact>
     Sub ASegmentsSetListsTheEnemiesItHolds()
         Dim f As Form1 = OpenForm1(MakeRom())
@@ -22,10 +28,7 @@ Public Class SpriteBankTests
     <Fact>
     Sub SortListsAllEnemiesOrOneCategory()
         Dim f As Form1 = OpenForm1(MakeRom())
-        f.RB_IsSprite.Checked = True
-        Modal(Sub() f.Btn_Setting.PerformClick(),
-              Sub(d)
-                  Dim s As SpriteBankSetting = DirectCast(d, SpriteBankSetting)
+        Dialog(f, Sub(s)
                   Assert.Equal(48, s.LstView_Spr.Items.Count)
                   s.Cmb_SortEn.SelectedIndex = 7
                   Assert.Equal({"ヒートマン", "エアーマン", "ウッドマン", "バブルマン", "クイックマン", "フラッシュマン", "メタルマン", "クラッシュマン"}, Names(s.LstView_Spr.Items))
@@ -40,10 +43,7 @@ Public Class SpriteBankTests
     Sub AddEvictsTheOwnerOfAnotherWordAndOkSavesTheSets()
         Dim path As String = MakeRom()
         Dim f As Form1 = OpenForm1(path)
-        f.RB_IsSprite.Checked = True
-        Modal(Sub() f.Btn_Setting.PerformClick(),
-              Sub(d)
-                  Dim s As SpriteBankSetting = DirectCast(d, SpriteBankSetting)
+        Dialog(f, Sub(s)
                   Assert.Equal("100 101 102 103 104 105 [ 0F 16 30  0F 21 11 ]", s.TxT_Spr_Bin.Text)
                   s.LstView_Spr.Items(6).Selected = True
                   s.Btn_AddEn.PerformClick()
@@ -60,10 +60,7 @@ Public Class SpriteBankTests
     <Fact>
     Sub AddWithoutSelectionDoesNothingClearEmptiesAndCancelKeepsTheImage()
         Dim f As Form1 = OpenForm1(MakeRom())
-        f.RB_IsSprite.Checked = True
-        Modal(Sub() f.Btn_Setting.PerformClick(),
-              Sub(d)
-                  Dim s As SpriteBankSetting = DirectCast(d, SpriteBankSetting)
+        Dialog(f, Sub(s)
                   s.Sel_Index.SelectedIndex = 2
                   s.Btn_AddEn.PerformClick()
                   Assert.Equal("300 301 302 303 304 305 [ 0F 16 30  0F 21 11 ]", s.TxT_Spr_Bin.Text)
@@ -78,19 +75,14 @@ Public Class SpriteBankTests
     <Fact>
     Sub PaletteButtonTakesTheClickedColourRightClickCancelsAndReopeningShowsTheImage()
         Dim f As Form1 = OpenForm1(MakeRom())
-        f.RB_IsSprite.Checked = True
-        Modal(Sub() f.Btn_Setting.PerformClick(),
-              Sub(d)
-                  Dim s As SpriteBankSetting = DirectCast(d, SpriteBankSetting)
+        Dialog(f, Sub(s)
                   Modal(Sub() s.Pal21.PerformClick(), Sub(p) PickColour(p, &H2A))
                   Modal(Sub() s.Pal22.PerformClick(), Sub(p) Invoke(p, "Tb_MouseUp", DirectCast(p, SelectPalette).Tb, Mouse(MouseButtons.Right, 1, 1)))
                   Assert.Equal("100 101 102 103 104 105 [ 0F 16 30  2A 21 11 ]", s.TxT_Spr_Bin.Text)
                   Assert.Equal(NesColour(&H2A), s.Pal21.BackColor)
                   s.Cancel_Button.PerformClick()
               End Sub)
-        Modal(Sub() f.Btn_Setting.PerformClick(),
-              Sub(d)
-                  Dim s As SpriteBankSetting = DirectCast(d, SpriteBankSetting)
+        Dialog(f, Sub(s)
                   Assert.Equal(NesColour(&HF), s.Pal21.BackColor)
                   Modal(Sub() s.Pal21.PerformClick(), Sub(p) PickColour(p, &H2A))
                   s.OK_Button.PerformClick()
@@ -102,10 +94,7 @@ Public Class SpriteBankTests
     <Fact>
     Sub PaletteCombosApplyAnEnemysPalette()
         Dim f As Form1 = OpenForm1(MakeRom())
-        f.RB_IsSprite.Checked = True
-        Modal(Sub() f.Btn_Setting.PerformClick(),
-              Sub(d)
-                  Dim s As SpriteBankSetting = DirectCast(d, SpriteBankSetting)
+        Dialog(f, Sub(s)
                   Assert.Equal({"エビ", "カニ", "カエル"}, s.Cm_Pal1.Items.Cast(Of String).ToArray())
                   Assert.Equal({"M-445", "ヤドカリ", "アンコウ"}, s.Cm_Pal2.Items.Cast(Of String).ToArray())
                   s.Cm_Pal1.SelectedIndex = 1
