@@ -225,6 +225,8 @@ Public Class Form1
                 ScrAdr += 1
             End While
 
+            ' As in Form1_Load, the combos are reset with IsInitialized False, so the new file's
+            ' chip bytes in buf stay as read.
             IsInitialized = False
             Cm_Chip1.SelectedIndex = 0
             Cm_Chip2.SelectedIndex = 0
