@@ -99,7 +99,7 @@ Public Class Form1Tests
     Sub OpeningAnotherFileShowsItsOwnChips()
         Dim f As Form1 = OpenForm1(MakeRom())
         f.romOpen.FileName = MakeRom(6)
-        Modal(Sub() f.M_F_Open.PerformClick(), Sub(d) d.AcceptButton.PerformClick())
+        Modal(Of Form)(Sub() f.M_F_Open.PerformClick(), Sub(d) d.AcceptButton.PerformClick())
         Assert.Equal(6, f.Cm_Chip1.SelectedIndex)
         Assert.Equal(6, Form1.buf(ChipAdr))
         f.Close()

@@ -23,9 +23,8 @@ Public Class Form2Tests
     <Fact>
     Sub MenuOpensThePlayerWhichPlaysTheTextFromTheTopOnEachClick()
         Dim f As Form1 = OpenForm1(MakeRom())
-        Modal(Sub() f.M_F_Midi.PerformClick(),
-              Sub(d)
-                  Dim m As Form2 = DirectCast(d, Form2)
+        Modal(Of Form2)(Sub() f.M_F_Midi.PerformClick(),
+              Sub(m)
                   m.TextBox1.Text = "05 30 00 04 45 09"
                   Dim played As String = Stderr(Sub()
                                                     m.Button1.PerformClick()

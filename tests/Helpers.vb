@@ -47,25 +47,25 @@ Module Helpers
 
     ''' <summary>Runs open, which shows a modal form, and act on that form from a timer inside its modal
     ''' loop; a failure in act closes the form and is thrown here, and so is a form that never opened.</summary>
-    Sub Modal(ByVal open As Action, ByVal act As Action(Of Form))
+    Sub Modal(Of T As Form)(ByVal open As Action, ByVal act As Action(Of T))
         Dim n As Integer = Application.OpenForms.Count
         Dim failure As Exception = New InvalidOperationException("no form opened")
-        Dim t As New Timer With {.Interval = 20}
-        AddHandler t.Tick, Sub()
+        Dim ticker As New Timer With {.Interval = 20}
+        AddHandler ticker.Tick, Sub()
                                If Application.OpenForms.Count <= n Then Return
-                               t.Dispose()
+                               ticker.Dispose()
                                Dim d As Form = Application.OpenForms(Application.OpenForms.Count - 1)
                                Try
                                    failure = Nothing
-                                   act(d)
+                                   act(DirectCast(d, T))
                                Catch ex As Exception
                                    failure = ex
                                    d.Close()
                                End Try
                            End Sub
-        t.Start()
+        ticker.Start()
         open()
-        t.Dispose()
+        ticker.Dispose()
         If failure IsNot Nothing Then Throw New Exception("in the dialog", failure)
     End Sub
 
@@ -73,7 +73,7 @@ Module Helpers
     Function OpenForm1(ByVal path As String) As Form1
         Dim f As New Form1
         f.romOpen.FileName = path
-        Modal(Sub() f.Show(), Sub(d) d.AcceptButton.PerformClick())
+        Modal(Of Form)(Sub() f.Show(), Sub(d) d.AcceptButton.PerformClick())
         Return f
     End Function
 
@@ -86,8 +86,8 @@ Module Helpers
     End Sub
 
     ''' <summary>Clicks the colour n in an open SelectPalette.</summary>
-    Sub PickColour(ByVal d As Form, ByVal n As Integer)
-        For Each c As Button In DirectCast(d, SelectPalette).Tb.Controls
+    Sub PickColour(ByVal d As SelectPalette, ByVal n As Integer)
+        For Each c As Button In d.Tb.Controls
             If c.TabIndex = n Then c.PerformClick()
         Next
     End Sub

@@ -12,16 +12,15 @@ Public Class PaletteSettingTests
     Sub EditsByPasteAndByChooserAndOkWritesTheStagePalette()
         Dim path As String = MakeRom()
         Dim f As Form1 = OpenForm1(path)
-        Modal(Sub() f.Btn_StgPal.PerformClick(),
-              Sub(d)
-                  Dim p As PaletteSetting = DirectCast(d, PaletteSetting)
+        Modal(Of PaletteSetting)(Sub() f.Btn_StgPal.PerformClick(),
+              Sub(p)
                   Dim row As Control.ControlCollection = p.P_nowPal.Controls
                   Assert.Equal(NesColour(5), row(1).BackColor)
                   Invoke(p, "lbl_MouseUp", row(3), Mouse(MouseButtons.Right, 1, 1))
                   Invoke(p, "lbl_MouseUp", row(1), Mouse(MouseButtons.Left, 1, 1))
                   Assert.Equal(NesColour(&HF), row(1).BackColor)
                   p.Cm_EditMode.SelectedIndex = 1
-                  Modal(Sub() Invoke(p, "lbl_MouseUp", row(2), Mouse(MouseButtons.Left, 1, 1)), Sub(s) PickColour(s, &H2A))
+                  Modal(Sub() Invoke(p, "lbl_MouseUp", row(2), Mouse(MouseButtons.Left, 1, 1)), Sub(s As SelectPalette) PickColour(s, &H2A))
                   Assert.Equal(NesColour(&H2A), row(2).BackColor)
                   p.OK_Button.PerformClick()
               End Sub)
@@ -33,9 +32,8 @@ Public Class PaletteSettingTests
     <Fact>
     Sub AnimationPreviewPaintsTheAnimationPalettesOverTheFirstRowAndCancelKeepsTheImage()
         Dim f As Form1 = OpenForm1(MakeRom())
-        Modal(Sub() f.Btn_StgPal.PerformClick(),
-              Sub(d)
-                  Dim p As PaletteSetting = DirectCast(d, PaletteSetting)
+        Modal(Of PaletteSetting)(Sub() f.Btn_StgPal.PerformClick(),
+              Sub(p)
                   Dim label1 As Control = p.P_nowPal.Controls(1)
                   p.Chk_IsAnimate.Checked = True
                   ' Colour 1 of animation palettes 1 and 2 are &H25 and &H35.
@@ -43,7 +41,7 @@ Public Class PaletteSettingTests
                   Assert.True(WaitFor(Function() label1.BackColor = NesColour(&H35)))
                   p.Chk_IsAnimate.Checked = False
                   Assert.Equal(NesColour(5), p.P_nowPal.Controls(1).BackColor)
-                  Modal(Sub() Invoke(p, "lbl_MouseUp", p.P_nowPal.Controls(1), Mouse(MouseButtons.Left, 1, 1)), Sub(s) PickColour(s, &H2A))
+                  Modal(Sub() Invoke(p, "lbl_MouseUp", p.P_nowPal.Controls(1), Mouse(MouseButtons.Left, 1, 1)), Sub(s As SelectPalette) PickColour(s, &H2A))
                   p.Cancel_Button.PerformClick()
               End Sub)
         Assert.Equal(5, Form1.buf(PaletteSetting.PaletteAdr + 3))

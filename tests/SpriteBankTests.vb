@@ -11,7 +11,7 @@ Public Class SpriteBankTests
     ''' <summary>Turns on sprite bank mode and runs act on the dialog that 設定 opens.</summary>
     Private Shared Sub Dialog(ByVal f As Form1, ByVal act As Action(Of SpriteBankSetting))
         f.RB_IsSprite.Checked = True
-        Modal(Sub() f.Btn_Setting.PerformClick(), Sub(d) act(DirectCast(d, SpriteBankSetting)))
+        Modal(Sub() f.Btn_Setting.PerformClick(), act)
     End Sub
 
     <Fact>
@@ -76,15 +76,15 @@ Public Class SpriteBankTests
     Sub PaletteButtonTakesTheClickedColourRightClickCancelsAndReopeningShowsTheImage()
         Dim f As Form1 = OpenForm1(MakeRom())
         Dialog(f, Sub(s)
-                  Modal(Sub() s.Pal21.PerformClick(), Sub(p) PickColour(p, &H2A))
-                  Modal(Sub() s.Pal22.PerformClick(), Sub(p) Invoke(p, "Tb_MouseUp", DirectCast(p, SelectPalette).Tb, Mouse(MouseButtons.Right, 1, 1)))
+                  Modal(Sub() s.Pal21.PerformClick(), Sub(p As SelectPalette) PickColour(p, &H2A))
+                  Modal(Sub() s.Pal22.PerformClick(), Sub(p As SelectPalette) Invoke(p, "Tb_MouseUp", p.Tb, Mouse(MouseButtons.Right, 1, 1)))
                   Assert.Equal("100 101 102 103 104 105 [ 0F 16 30  2A 21 11 ]", s.TxT_Spr_Bin.Text)
                   Assert.Equal(NesColour(&H2A), s.Pal21.BackColor)
                   s.Cancel_Button.PerformClick()
               End Sub)
         Dialog(f, Sub(s)
                   Assert.Equal(NesColour(&HF), s.Pal21.BackColor)
-                  Modal(Sub() s.Pal21.PerformClick(), Sub(p) PickColour(p, &H2A))
+                  Modal(Sub() s.Pal21.PerformClick(), Sub(p As SelectPalette) PickColour(p, &H2A))
                   s.OK_Button.PerformClick()
               End Sub)
         Assert.Equal(&H2A, Form1.buf(SpriteBankSetting.SpriteSetAdr + &HF))
