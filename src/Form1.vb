@@ -184,10 +184,10 @@ Public Class Form1
             ' 233557 is written for all 14 stages. 233571, 233585 and 233599 hold one byte per
             ' stage and are written only for the selected stage, the same byte on every pass.
             For i As Integer = 0 To 13
-                fileStream.Seek(248916 + i, IO.SeekOrigin.Begin)
-                fileStream.WriteByte(buf(248916 + i))
-                fileStream.Seek(248917 + i, IO.SeekOrigin.Begin)
-                fileStream.WriteByte(buf(248917 + i))
+                fileStream.Seek(248916 + i * 2, IO.SeekOrigin.Begin)
+                fileStream.WriteByte(buf(248916 + i * 2))
+                fileStream.Seek(248917 + i * 2, IO.SeekOrigin.Begin)
+                fileStream.WriteByte(buf(248917 + i * 2))
                 fileStream.Seek(233557 + i, IO.SeekOrigin.Begin)
                 fileStream.WriteByte(buf(233557 + i))
                 fileStream.Seek(233571 + stgsel.SelectedIndex, IO.SeekOrigin.Begin)

@@ -46,7 +46,7 @@ Public Class Form1Tests
         Dim path As String = MakeRom()
         Dim f As Form1 = OpenForm1(path)
         Assert.Equal(3, f.Cm_Chip1.SelectedIndex)
-        f.stgsel.SelectedIndex = 2
+        f.stgsel.SelectedIndex = &HA
         f.num_Shutter.Value = &HB
         f.num_Boss.Value = &HD
         f.num_ShutterPal.Value = &H55
@@ -56,12 +56,12 @@ Public Class Form1Tests
         f.Cm_Chip2.SelectedIndex = 1
         f.M_F_OverWrite.PerformClick()
         Dim rom As Byte() = IO.File.ReadAllBytes(path)
-        Assert.Equal(New Byte() {7, 1}, rom.Skip(ChipAdr + 4).Take(2).ToArray())
-        Assert.Equal(&H40, rom(ShutterYAdr + 2))
-        Assert.Equal(&H55, rom(ShutterYAdr + 14 + 2))
-        Assert.Equal(&HB, rom(ShutterYAdr + 28 + 2))
-        Assert.Equal(&HD, rom(ShutterYAdr + 42 + 2))
-        Assert.Equal(&H90, rom(2 * &H4000 + &H3B11))
+        Assert.Equal(New Byte() {7, 1}, rom.Skip(ChipAdr + &HA * 2).Take(2).ToArray())
+        Assert.Equal(&H40, rom(ShutterYAdr + &HA))
+        Assert.Equal(&H55, rom(ShutterYAdr + 14 + &HA))
+        Assert.Equal(&HB, rom(ShutterYAdr + 28 + &HA))
+        Assert.Equal(&HD, rom(ShutterYAdr + 42 + &HA))
+        Assert.Equal(&H90, rom(2 * &H4000 + &H3B14))
         Assert.Equal(New Byte() {3, 5}, rom.Skip(ChipAdr).Take(2).ToArray())
         f.Close()
     End Sub

@@ -8,7 +8,8 @@ Module Helpers
     Public Const ShutterYAdr As Integer = 233557
 
     ' Stage s: scroll lists 23 81 42 03|04 and 82 01, sprite indices, 14 sprite sets (set k slot j =
-    ' (k+1)*&H100+j), enemy and item screens, Y positions, checkpoints 2 5 9, two animation palettes.
+    ' (k+1)*&H100+j), enemy and item screens, Y positions, checkpoints 2 5 9 (stage s + 8: 0 3 3 on its
+    ' list 82 01, which &H3B43 points at), two animation palettes.
     Function MakeRom(Optional ByVal chip As Byte = 3) As String
         Dim rom(16 + 16 * &H4000 - 1) As Byte
         For s As Integer = 0 To 7
@@ -25,7 +26,8 @@ Module Helpers
             Next
             CType(New Byte() {0, 1, 2, 4, 6, 8, 10, &HFF}, Byte()).CopyTo(rom, b + &H3610)
             CType(New Byte() {0, 2, 5, 7, 9, &HFF}, Byte()).CopyTo(rom, b + &H3A10)
-            CType(New Byte() {&H40, &H50, &H60, &H44, &H54, &H64, 2, 5, 9, 0, 1, 2}, Byte()).CopyTo(rom, b + &H3B10)
+            CType(New Byte() {&H40, &H50, &H60, &H44, &H54, &H64, 2, 5, 9, 0, 3, 3}, Byte()).CopyTo(rom, b + &H3B10)
+            CType(New Byte() {0, 1, 3, 4, 5, 5}, Byte()).CopyTo(rom, b + &H3B40)
             rom(b + &H3E10) = 2
             rom(b + &H3E11) = 8
             For i As Integer = 0 To 96
