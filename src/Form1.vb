@@ -289,13 +289,14 @@ Public Class Form1
                         ' Screen coordinates are used here because labelGroup_MouseDown took its
                         ' offsets against the screen point.
                         pt = DirectCast(sender, Label).PointToScreen(e.Location)
+                        i = -1
                         For Each lbl As Label In labelGroup
                             ' Only labels coloured CadetBlue by labelGroup_MouseDown move: the
                             ' clicked one and all after it.
                             If lbl.BackColor <> Color.CadetBlue Then Continue For
                             ' i takes the first moving label's number, so pX and pY are indexed
-                            ' from 0.
-                            If i = 0 Then
+                            ' from 0. It starts at -1, because that number can be 0.
+                            If i = -1 Then
                                 'シェンダの値を取得！これがpX・pYの基準点（+1）になる計算頭に入れなければ+の値を移動したラベルの背景色を保持しておく方法はない
                                 i = Convert.ToInt16(lbl.Text, 16) '次の片付けにより不要かも
                             End If
@@ -350,6 +351,9 @@ Public Class Form1
     Private Sub Form1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
         Select Case e.Delta
             Case Is < 0
+                ' Zooming out stops at a label height of 1; below that the byte sizes would
+                ' overflow.
+                If YSIZE = 1 Then Exit Sub
                 XSIZE -= 1 'プレイエリアの幅縮小
                 YSIZE -= 1
             Case Is > 0
@@ -697,6 +701,8 @@ Public Class Form1
             RemoveHandler lbl.MouseDown, AddressOf labelGroup_MouseDown
             RemoveHandler lbl.MouseMove, AddressOf Pn_Scroll_MouseMove
             RemoveHandler lbl.MouseUp, AddressOf Pn_Scroll_MouseUp
+            lbl.Font.Dispose()
+            lbl.Dispose()
         Next
         '既存配列削除
         labelGroup.Clear() 'メモリ解放も同時におこるのか？？

@@ -37,7 +37,8 @@ Public Class Form2
         Dim wdat As UInteger
         Dim rt As UInteger
         If Mode Then
-            wdat = &H90
+            ' Controller 123 (all notes off) on channel 1 stops the notes that are sounding.
+            wdat = &H7BB0
         Else
             wdat = Vel * &H10000 + &H80
         End If
@@ -53,7 +54,7 @@ Public Class Form2
     Sub MD_PitchBend(ByVal pitch As Byte)
         Dim wdat As UInteger
         Dim rt As UInteger
-        wdat = pitch * &H64 + &HE0
+        wdat = pitch * &H100 + &HE0
         rt = midiOutShortMsg(hMidOut, wdat)
     End Sub
     Dim cnt As Integer = 0
@@ -86,10 +87,13 @@ Public Class Form2
         While 1
             If TextBox1.Text = "" Then Exit Sub
             Try
-                ' Each byte takes three characters. Reading past the end of the text counts as end
-                ' command 09. The operand reads below do not get this mapping.
+                ' Each byte takes three characters. Reading past the end of the text, or a byte that
+                ' is not hex, counts as end command 09. The operand reads below do not get this
+                ' mapping.
                 byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
             Catch ex As ArgumentOutOfRangeException
+                byData = &H9
+            Catch ex As FormatException
                 byData = &H9
             End Try
             Select Case byData

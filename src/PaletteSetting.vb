@@ -107,6 +107,13 @@ Public Class PaletteSetting
 		Gr_Anim2nd.Controls.Clear()
 		Gr_Anim3rd.Controls.Clear()
 		Gr_Anim4th.Controls.Clear()
+		' The old labels leave the tooltip and are disposed.
+		For Each pal As ArrayList In {nowPal, animPal}
+			For Each lbl As Label In pal
+				TTp.SetToolTip(lbl, Nothing)
+				lbl.Dispose()
+			Next
+		Next
 		nowPal.Clear()
 		animPal.Clear()
 
@@ -198,6 +205,9 @@ Public Class PaletteSetting
 			_Color = CType(CType(sender, Label).Name, Byte)
 			Lb_editmode.BackColor = Conv_Color(_Color)
 			Cm_EditMode.SelectedIndex = 0
+			Exit Sub
+		Else
+			' Other buttons leave the colour unchanged.
 			Exit Sub
 		End If
 

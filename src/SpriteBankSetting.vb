@@ -216,6 +216,8 @@ Public Class SpriteBankSetting
                 Else
                     If spriteBank(index, CInt(.Name)) <> 0 Then
                         If en.Graph(CInt(.Name)) = spriteBank(index, CInt(.Name)) Then
+                            ' The colour of the enemy that held the slot, for a shared slot below.
+                            Dim x As Color = .BackColor
                             .Tag = en.Index
                             Select Case LbLColorCount
                                 Case 0
@@ -236,10 +238,9 @@ Public Class SpriteBankSetting
                                     .BackColor = Color.Purple
                             End Select
                             If IsPiled = CByte(.Name) Then
-                                Dim x As Windows.Forms.Label = pattenGroup(index)(CInt(.Name))
-                                Dim c As Integer() = {CInt(CInt(.BackColor.R) + CInt(x.BackColor.R)) \ 2, _
-                                        CInt(CInt(.BackColor.G) + CInt(x.BackColor.G)) \ 2, _
-                                        CInt(CInt(.BackColor.B) + CInt(x.BackColor.B)) \ 2}
+                                Dim c As Integer() = {CInt(CInt(.BackColor.R) + CInt(x.R)) \ 2, _
+                                        CInt(CInt(.BackColor.G) + CInt(x.G)) \ 2, _
+                                        CInt(CInt(.BackColor.B) + CInt(x.B)) \ 2}
                                 ' Dropping alpha by 0x40 (0xFF becomes 0xBF) together with the
                                 ' text marks a slot shared with another enemy.
                                 .BackColor = Color.FromArgb(CInt(.BackColor.A) - &H40, CByte(c(0)), CByte(c(1)), CByte(c(2)))

@@ -25,6 +25,11 @@ Public Class Form1Tests
         Assert.Equal("80 21 20 81 42 03", f.TxT_Scr.Text)
         Drag(f, 1, 0, 40)
         Assert.Equal("40 21 20 81 42 03", f.TxT_Scr.Text)
+        ' Dragging from label 0 moves every label by the cursor's step.
+        Dim before As Drawing.Point() = f.Pn_Scroll.Controls.Cast(Of Control).Select(Function(c) c.Location).ToArray()
+        Invoke(f, "labelGroup_MouseDown", f.Pn_Scroll.Controls(0), Mouse(MouseButtons.Left, 1, 1))
+        Invoke(f, "Pn_Scroll_MouseMove", f.Pn_Scroll.Controls(0), Mouse(MouseButtons.Left, 6, 1))
+        Assert.Equal(before.Select(Function(p) p + New Drawing.Size(5, 0)), f.Pn_Scroll.Controls.Cast(Of Control).Select(Function(c) c.Location))
         f.Close()
     End Sub
 
@@ -92,6 +97,13 @@ Public Class Form1Tests
         Assert.Equal(New Drawing.Size(19, 18), f.Pn_Scroll.Controls(0).Size)
         Invoke(f, "Pn_Scroll_MouseDown", f.Pn_Scroll, Mouse(MouseButtons.Right, 5, 5))
         Assert.Equal(New Drawing.Size(17, 16), f.Pn_Scroll.Controls(0).Size)
+        ' Zooming out stops at a height of 1, and the labels it replaces are disposed.
+        Dim old As Control = f.Pn_Scroll.Controls(0)
+        For n As Integer = 1 To 20
+            Invoke(f, "Form1_MouseWheel", f, Mouse(MouseButtons.None, 0, 0, -120))
+        Next
+        Assert.Equal(New Drawing.Size(2, 1), f.Pn_Scroll.Controls(0).Size)
+        Assert.True(old.IsDisposed)
         f.Close()
     End Sub
 
