@@ -88,78 +88,83 @@ Public Class Form2
             If TextBox1.Text = "" Then Exit Sub
             Try
                 ' Each byte takes three characters. Reading past the end of the text, or a byte that
-                ' is not hex, counts as end command 09. The operand reads below do not get this
-                ' mapping.
+                ' is not hex, counts as end command 09.
                 byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
             Catch ex As ArgumentOutOfRangeException
                 byData = &H9
             Catch ex As FormatException
                 byData = &H9
             End Try
-            Select Case byData
-                Case &H0
-                    cnt += 3
-                    byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
-                    TempoMul = byData
-                Case &H1
-                    cnt += 3
-                    byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
-                    Pitch = byData
-                Case &H2
-                    cnt += 3
-                    byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
-                    ' Only 00, 40, 80 and C0 change the program, and C0 picks the same program as
-                    ' 40. Any other value leaves it unchanged.
-                    Select Case byData
-                        Case &H0
-                            MD_ChangeTone(0)
-                        Case &H40
-                            MD_ChangeTone(1)
-                        Case &H80
-                            MD_ChangeTone(2)
-                        Case &HC0
-                            MD_ChangeTone(1)
-                    End Select
-                Case &H3
-                    Volume = Convert.ToByte(TextBox1.Text.Substring(cnt + 3, 2), 16)
-                    ' Low nibble n becomes velocity (n+1)*8-1, so 0F gives 127 and 00 gives 7.
-                    Volume = Volume And &HF
-                    Volume = (Volume + 1) * 8 - 1
-                    cnt += 3
-                Case &H4
-                    ' Skips three operand bytes.
-                    cnt += 9
-                Case &H5
-                    Base = Convert.ToByte(TextBox1.Text.Substring(cnt + 3, 2), 16)
-                    ' Base is the MIDI key for note offset 0. Operand 30 hex gives 48+12 = 60.
-                    Base = Base + 12
-                    cnt += 3
-                Case &H6
-                    ' The dotted flag applies to the next note only.
-                    Futen = True
-                Case &H7
-                    cnt += 6
-                Case &H8
-                    cnt += 3
-                Case &H9
-                    MD_Off(True)
-                    Exit While
-                Case Else
-                    '長さ( 02,1A,00 02-1A 0-1-1 Bit（1Tone=C:Dec.）11　-Byte Len (1tone=60) 11　-111)
-                    If (byData And &H1F) = 0 Then
+            Try
+                Select Case byData
+                    Case &H0
+                        cnt += 3
+                        byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
+                        TempoMul = byData
+                    Case &H1
+                        cnt += 3
+                        byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
+                        Pitch = byData
+                    Case &H2
+                        cnt += 3
+                        byData = Convert.ToByte(TextBox1.Text.Substring(cnt, 2), 16)
+                        ' Only 00, 40, 80 and C0 change the program, and C0 picks the same program as
+                        ' 40. Any other value leaves it unchanged.
+                        Select Case byData
+                            Case &H0
+                                MD_ChangeTone(0)
+                            Case &H40
+                                MD_ChangeTone(1)
+                            Case &H80
+                                MD_ChangeTone(2)
+                            Case &HC0
+                                MD_ChangeTone(1)
+                        End Select
+                    Case &H3
+                        Volume = Convert.ToByte(TextBox1.Text.Substring(cnt + 3, 2), 16)
+                        ' Low nibble n becomes velocity (n+1)*8-1, so 0F gives 127 and 00 gives 7.
+                        Volume = Volume And &HF
+                        Volume = (Volume + 1) * 8 - 1
+                        cnt += 3
+                    Case &H4
+                        ' Skips three operand bytes.
+                        cnt += 9
+                    Case &H5
+                        Base = Convert.ToByte(TextBox1.Text.Substring(cnt + 3, 2), 16)
+                        ' Base is the MIDI key for note offset 0. Operand 30 hex gives 48+12 = 60.
+                        Base = Base + 12
+                        cnt += 3
+                    Case &H6
+                        ' The dotted flag applies to the next note only.
+                        Futen = True
+                    Case &H7
+                        cnt += 6
+                    Case &H8
+                        cnt += 3
+                    Case &H9
                         MD_Off(True)
-                    Else
-                        MD_On(Base + (byData And &H1F))
-                    End If
-                    ' Byte 45 with TempoMul 4 gives index 2 and length 8. 8*4 = 32, times 1.1 is
-                    ' 35 ms after Integer rounding. Indexes 0 and 1 give no wait.
-                    Len = ArrLen((byData And &HE0) \ 32) * TempoMul
-                    Len *= 1.1
-                    If Futen Then Len *= 1.5
-                    If Not Pitch = 0 Then MD_PitchBend(Pitch)
-                    Futen = False
-                    Thread.Sleep(Len)
-            End Select
+                        Exit While
+                    Case Else
+                        '長さ( 02,1A,00 02-1A 0-1-1 Bit（1Tone=C:Dec.）11　-Byte Len (1tone=60) 11　-111)
+                        If (byData And &H1F) = 0 Then
+                            MD_Off(True)
+                        Else
+                            MD_On(Base + (byData And &H1F))
+                        End If
+                        ' Byte 45 with TempoMul 4 gives index 2 and length 8. 8*4 = 32, times 1.1 is
+                        ' 35 ms after Integer rounding. Indexes 0 and 1 give no wait.
+                        Len = ArrLen((byData And &HE0) \ 32) * TempoMul
+                        Len *= 1.1
+                        If Futen Then Len *= 1.5
+                        If Not Pitch = 0 Then MD_PitchBend(Pitch)
+                        Futen = False
+                        Thread.Sleep(Len)
+                End Select
+            Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is ArgumentOutOfRangeException
+                ' An operand that is missing or not hex ends the text as command 09 does.
+                MD_Off(True)
+                Exit While
+            End Try
             ' Steps past the opcode, since the cases above added only their operand bytes.
             cnt += 3
         End While

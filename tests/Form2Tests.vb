@@ -31,13 +31,15 @@ Public Class Form2Tests
                                                     m.Button1.PerformClick()
                                                 End Sub)
                   Assert.Equal(String.Concat(Enumerable.Repeat("90 41 7F" & vbLf & "B0 7B 00" & vbLf, 2)), played)
-                  ' Pitch 05 goes into the bend's first data byte, and a byte that is not hex ends the text.
+                  ' Pitch 05 goes into the bend's first data byte, and a byte or operand that is not hex ends the text.
                   m.TextBox1.Text = "01 05 05 30 00 04 45 ZZ"
                   played = Stderr(Sub()
                                       m.Button1.PerformClick()
                                       m.Button1.PerformClick()
                                   End Sub)
                   Assert.Equal(String.Concat(Enumerable.Repeat("90 41 7F" & vbLf & "E0 05 00" & vbLf & "B0 7B 00" & vbLf, 2)), played)
+                  m.TextBox1.Text = "05 3Z"
+                  Assert.Equal("B0 7B 00" & vbLf, Stderr(Sub() m.Button1.PerformClick()))
                   m.TextBox1.Text = ""
                   Assert.Equal("", Stderr(Sub() m.Button1.PerformClick()))
                   m.Close()
