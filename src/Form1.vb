@@ -990,7 +990,9 @@ Public Class Form1
                 End If
                 'ボス開始部屋
                 If Convert.ToByte(lbl.Text, 16) = buf(233599 + stgsel.SelectedIndex) Then
+                    Dim oldFont As Font = lbl.Font
                     lbl.Font = New Font("ＭＳ Ｐ明朝", foSIZE)
+                    oldFont.Dispose()
                     lbl.ForeColor = Color.DeepSkyBlue
                 End If
             Next
