@@ -10,7 +10,7 @@ Public Class NES
     ''' </summary>
     Public Shared Function SetAddress(ByVal stg As Integer, ByVal mode As ROMAdr) As Integer
         Select Case mode
-            Case Rock2edit.NES.ROMAdr.ScrollIndex
+            Case ROMAdr.ScrollIndex
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H34 * &H100 + &H10
                 Else
@@ -18,86 +18,86 @@ Public Class NES
                     ' already hold the image. For stage 9 this is &H4000+&H3410+buf(&H7B43).
                     Return (stg - 8) * (1024 * &H10) + &H34 * &H100 + &H10 + Form1.buf((stg - 8) * (1024 * &H10) + &H3B * &H100 + &H43)
                 End If
-            Case Rock2edit.NES.ROMAdr.SpriteBankIndex
+            Case ROMAdr.SpriteBankIndex
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H34 * &H100 + &H3C
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H34 * &H100 + &H3C + Form1.buf((stg - 8) * (1024 * &H10) + &H3B * &H100 + &H43)
                 End If
-            Case Rock2edit.NES.ROMAdr.SpriteSet
+            Case ROMAdr.SpriteSet
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H34 * &H100 + &H70
                 Else
                     ' Same offset as stage stg-8, with no added shift.
                     Return (stg - 8) * (1024 * &H10) + &H34 * &H100 + &H70
                 End If
-            Case Rock2edit.NES.ROMAdr.YPosition
+            Case ROMAdr.YPosition
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.ContinueScreen
+            Case ROMAdr.ContinueScreen
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.EnemyIndex
+            Case ROMAdr.EnemyIndex
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 2
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 2 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.ItemIndex
+            Case ROMAdr.ItemIndex
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 3
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 3 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.MAdrBackLow
+            Case ROMAdr.MAdrBackLow
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 4
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 4 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.MAdrBackHigh
+            Case ROMAdr.MAdrBackHigh
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 5
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 5 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.MAdrFrontLow
+            Case ROMAdr.MAdrFrontLow
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 6
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 6 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.MAdrFrontHigh
+            Case ROMAdr.MAdrFrontHigh
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 7
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 7 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.ContinueScroll
+            Case ROMAdr.ContinueScroll
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 8
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 8 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.ContinueLScr
+            Case ROMAdr.ContinueLScr
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 9
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 9 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.ContinueRScr
+            Case ROMAdr.ContinueRScr
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 10
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3B * &H100 + &H10 + 6 * 10 + 3
                 End If
-            Case Rock2edit.NES.ROMAdr.PaletteSet
+            Case ROMAdr.PaletteSet
                 If stg < 8 Then
                     ' Palettes sit at &H3E10 for stages below 8 and at &H3F10 of the same bank for
                     ' stage+8.
@@ -105,7 +105,7 @@ Public Class NES
                 Else
                     Return (stg - 8) * (1024 * &H10) + &H3F * &H100 + &H10
                 End If
-            Case Rock2edit.NES.ROMAdr.PaletteAnim
+            Case ROMAdr.PaletteAnim
                 If stg < 8 Then
                     Return stg * (1024 * &H10) + &H3E * &H100 + &H32
                 Else
