@@ -249,8 +249,8 @@ Public Class Form1
     Private Sub StgselSelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stgsel.SelectedIndexChanged
         ' Every address is set before ScrLoad, which reads ScrAdr and SpriteIndexAdr through
         ' Scr_Bin_Out.
-        ScrAdr = NES.SetAddress(CByte(stgsel.SelectedIndex), NES.ROMAdr.ScrollIndex) 'ADR_底辺はカウントを入れない
-        CntScreenAdr = NES.SetAddress(CByte(stgsel.SelectedIndex), NES.ROMAdr.ContinueScreen)
+        ScrAdr = NES.SetAddress(stgsel.SelectedIndex, NES.ROMAdr.ScrollIndex) 'ADR_底辺はカウントを入れない
+        CntScreenAdr = NES.SetAddress(stgsel.SelectedIndex, NES.ROMAdr.ContinueScreen)
         SpriteBankSetting.SpriteIndexAdr = NES.SetAddress(stgsel.SelectedIndex, NES.ROMAdr.SpriteBankIndex)
         SpriteBankSetting.SpriteSetAdr = NES.SetAddress(stgsel.SelectedIndex, NES.ROMAdr.SpriteSet)
         PaletteSetting.PaletteAdr = NES.SetAddress(stgsel.SelectedIndex, NES.ROMAdr.PaletteSet)
@@ -363,8 +363,7 @@ Public Class Form1
 
         ' The font size follows the label height: the default YSIZE 16 gives 9 pt, and 20 gives 10
         ' pt.
-        Dim i As Byte = YSIZE
-        Select Case i
+        Select Case YSIZE
             Case Is < 12
                 foSIZE = 4
             Case 12 To 15
@@ -473,7 +472,7 @@ Public Class Form1
         Try
             ' The Tag of Cnt2 or Cnt3 ("0" or "1") selects number() and the byte at CntScreenAdr +
             ' Tag + 1.
-            If CType(labelGroup(CInt(Convert.ToInt32(DirectCast(sender, NumericUpDown).Value) - 1)), Label).Tag Is Nothing Then
+            If CType(labelGroup(Convert.ToInt32(DirectCast(sender, NumericUpDown).Value) - 1), Label).Tag Is Nothing Then
                 ' If the label before the new value has no tag, the checkpoint is not at a segment
                 ' start. The value is then stepped on in the direction of the change, and the
                 ' setter raises this handler again until a tagged label is reached.
@@ -723,7 +722,7 @@ Public Class Form1
                     ' hex. Drag, join and colour code parse Text in base 16 and rely on it rising
                     ' by one per label.
                     .Name = p
-                    .Text = Hex(z0).ToString
+                    .Text = Hex(z0)
                     .ForeColor = Color.Gainsboro
                     .Font = New Font("MS UI Gothic", foSIZE)
                     .Location = New Point(x, ypos)
@@ -775,7 +774,6 @@ Public Class Form1
     ''' <param name="a"></param>
     ''' <remarks></remarks>
     Private Sub ScrTagLoad(ByVal a As Integer)
-        Dim i As Short = 0
         Dim x, ypos As Integer
         Dim z1Label As Label = DirectCast(labelGroup(0), Label)
         x = z1Label.Location.X
@@ -838,7 +836,7 @@ Public Class Form1
         Next
         Dim h As String = ""
         For Each txt As Byte In outlis
-            h += Hex(txt).ToString & " "
+            h += Hex(txt) & " "
             ' Only the closing byte lacks all top bits, so only it can print as one digit. The
             ' inserted 0 turns 1 into 01.
             If (txt And &HE0) = 0 Then
