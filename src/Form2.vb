@@ -21,41 +21,36 @@ Public Class Form2
         Return True
     End Function
     Sub MD_End()
-        Dim Dmy As UInteger
-        Dmy = midiOutReset(hMidOut)
-        Dmy = midiOutClose(hMidOut)
+        midiOutReset(hMidOut)
+        midiOutClose(hMidOut)
     End Sub
     Sub MD_On(ByVal note As Integer)
         Dim wdat As UInteger
-        Dim rt As UInteger
         ' Short message bytes, from low to high, are status 90 (note on, channel 1), key, then
         ' velocity. Note 65 at Volume 127 gives the low bytes 90 41 7F.
         wdat = Volume * &H10000 + note * &H100 + &H90 + &H20000000
-        rt = midiOutShortMsg(hMidOut, wdat)
+        midiOutShortMsg(hMidOut, wdat)
     End Sub
     Sub MD_Off(ByVal Mode As Boolean, Optional ByVal Vel As Byte = 0)
         Dim wdat As UInteger
-        Dim rt As UInteger
         If Mode Then
             ' Controller 123 (all notes off) on channel 1 stops the notes that are sounding.
             wdat = &H7BB0
         Else
             wdat = Vel * &H10000 + &H80
         End If
-        rt = midiOutShortMsg(hMidOut, wdat)
+        midiOutShortMsg(hMidOut, wdat)
     End Sub
     Sub MD_ChangeTone(ByVal tone As Integer)
         Dim wdat As UInteger
-        Dim rt As UInteger
         ' Program change on channel 1, with tone as the program number.
         wdat = tone * &H100 + &HC0
-        rt = midiOutShortMsg(hMidOut, wdat)
+        midiOutShortMsg(hMidOut, wdat)
     End Sub
     Sub MD_PitchBend(ByVal pitch As Byte)
         Dim wdat As UInteger
-        Dim rt As UInteger
         wdat = pitch * &H100 + &HE0
-        rt = midiOutShortMsg(hMidOut, wdat)
+        midiOutShortMsg(hMidOut, wdat)
     End Sub
     Dim cnt As Integer = 0
     Dim TempoMul As Byte = 0

@@ -117,7 +117,7 @@ Public Class PaletteSetting
 		nowPal.Clear()
 		animPal.Clear()
 
-		Dim C_Lbl As New Label
+		Dim C_Lbl As Label
 		For pr = 0 To 1
 			For pn = 0 To 15
 				C_Lbl = New Label
@@ -218,9 +218,9 @@ Public Class PaletteSetting
 	End Sub
 
 	Private Sub PaletteSetting_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-		ReDim palBuf(96)
+		ReDim palBuf(PAL_BUF_Size)
 
-		For i = 0 To 96
+		For i = 0 To PAL_BUF_Size
 			palBuf(i) = Form1.buf(PaletteAdr + i + 2)
 		Next
 
@@ -260,9 +260,8 @@ Public Class PaletteSetting
 
 	Private Sub Chk_IsAnimate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_IsAnimate.CheckedChanged
 		If Chk_IsAnimate.Checked = True Then
-			Dim D As TimerCallback = AddressOf AnimationTimer
 			' Fires at once, then every 16 ms.
-			TimerStats = New System.Threading.Timer(D, Nothing, 0, 16)
+			TimerStats = New System.Threading.Timer(AddressOf AnimationTimer, Nothing, 0, 16)
 		Else
 			TimerStats.Dispose()
 			frameCounter = 0

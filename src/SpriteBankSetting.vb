@@ -238,12 +238,12 @@ Public Class SpriteBankSetting
                                     .BackColor = Color.Purple
                             End Select
                             If IsPiled = CByte(.Name) Then
-                                Dim c As Integer() = {CInt(CInt(.BackColor.R) + CInt(x.R)) \ 2, _
-                                        CInt(CInt(.BackColor.G) + CInt(x.G)) \ 2, _
-                                        CInt(CInt(.BackColor.B) + CInt(x.B)) \ 2}
+                                Dim c As Integer() = {(CInt(.BackColor.R) + CInt(x.R)) \ 2, _
+                                        (CInt(.BackColor.G) + CInt(x.G)) \ 2, _
+                                        (CInt(.BackColor.B) + CInt(x.B)) \ 2}
                                 ' Dropping alpha by 0x40 (0xFF becomes 0xBF) together with the
                                 ' text marks a slot shared with another enemy.
-                                .BackColor = Color.FromArgb(CInt(.BackColor.A) - &H40, CByte(c(0)), CByte(c(1)), CByte(c(2)))
+                                .BackColor = Color.FromArgb(CInt(.BackColor.A) - &H40, c(0), c(1), c(2))
                                 .Text = "#共有あり"
                             Else
                                 .Text = ""
@@ -494,7 +494,6 @@ Public Class SpriteBankSetting
 
     '****************************************************************************************************
     Private Sub Btn_AddEn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_AddEn.Click
-        Dim dlg As New Form1
         If LstView_Spr.SelectedItems.Count = 0 Then Exit Sub
         En_spritebank_Write(LstView_Spr.SelectedItems(0).ImageIndex, Sel_Index.SelectedIndex)
     End Sub
