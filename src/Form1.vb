@@ -111,7 +111,7 @@ Public Class Form1
             ' stage address.
             stgsel.SelectedIndex = 0
 
-            RB_IsSecroll_CheckedChanged(Nothing, Nothing)
+            RB_IsScroll_CheckedChanged(Nothing, Nothing)
 
             fileStream.Dispose()
         Else
@@ -501,7 +501,7 @@ Public Class Form1
     ''' <param name="sender">sender</param>
     ''' <param name="e">e</param>
     ''' <remarks></remarks>
-    Private Sub RB_IsSecroll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB_IsScroll.CheckedChanged
+    Private Sub RB_IsScroll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RB_IsScroll.CheckedChanged
         Dim cl As Control
         Dim yn As Boolean = False
         If RB_IsScroll.Checked = True Then
@@ -533,7 +533,7 @@ Public Class Form1
         If RB_IsSprite.Checked = True Then
             RB_IsScroll.Checked = False
         End If
-        RB_IsSecroll_CheckedChanged(Nothing, Nothing)
+        RB_IsScroll_CheckedChanged(Nothing, Nothing)
     End Sub
     ''' <summary>
     ''' スプライトバンクセット設定ボタン イベントハンドラー
