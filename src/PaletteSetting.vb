@@ -1,5 +1,3 @@
-Imports System.Threading
-
 Public Class PaletteSetting
 	Private frameCounter As Integer = 0, _Color As Byte = 0
 
